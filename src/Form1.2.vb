@@ -243,5 +243,21 @@ Partial Public Class Form1
 
     End Sub
 
+    Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        Dim x As Object
+        x = MsgBox("全ての項目を削除します。よろしいですか？", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "削除")
+        If x = MsgBoxResult.Yes Then
+            ' Every name in List.ini has its card file; both go, and Pro.ini stays.
+            Dim 内容 As String
+            FileOpen(1, CurDir() & "\データ\List.ini", OpenMode.Input)
+            Do While Not EOF(1)
+                Input(1, 内容)
+                Kill(CurDir() & "\データ\" & 内容 & ".ini")
+            Loop
+            FileClose(1)
+            Kill(CurDir() & "\データ\List.ini")
+            yomikomi()
+        End If
+    End Sub
 
 End Class

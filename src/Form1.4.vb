@@ -482,4 +482,137 @@ Partial Public Class Form1
 
     End Sub
 
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
+        byouyomi(1, Lnokori2, M2, MT2, K2, KT2)
+    End Sub
+
+    Private Sub start3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles start3.Click
+        kaishi(2, start3, hun3, Timer3, Lnokori3, M3, MT3, K3, KT3)
+    End Sub
+
+    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
+        byouyomi(2, Lnokori3, M3, MT3, K3, KT3)
+    End Sub
+
+    Private Sub start4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles start4.Click
+        kaishi(3, start4, hun4, Timer4, Lnokori4, M4, MT4, K4, KT4)
+    End Sub
+
+    Private Sub Timer4_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer4.Tick
+        byouyomi(3, Lnokori4, M4, MT4, K4, KT4)
+    End Sub
+
+    Private Sub start5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles start5.Click
+        kaishi(4, start5, hun5, Timer5, Lnokori5, M5, MT5, K5, KT5)
+    End Sub
+
+    Private Sub Timer5_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer5.Tick
+        byouyomi(4, Lnokori5, M5, MT5, K5, KT5)
+    End Sub
+
+    Private Sub Button20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button20.Click
+        tuika(MT2, KT2)
+    End Sub
+
+    Private Sub Button19_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
+        tuika(MT3, KT3)
+    End Sub
+
+    Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
+        tuika(MT4, KT4)
+    End Sub
+
+    ''' <summary>
+    ''' Same state cycle as start1, for the slot whose counter is jikan(n).
+    ''' </summary>
+    Private Sub kaishi(ByVal n As Integer, ByVal st As Button, ByVal hn As NumericUpDown, ByVal tm As Timer, ByVal nokori As Label, ByVal M As Label, ByVal MT As TextBox, ByVal K As Label, ByVal KT As RichTextBox)
+        If tm.Enabled = False And st.Text = "暗記スタート" Then
+            jikan(n) = hn.Value * 60
+            st.Text = "問題表示"
+            nokori.ForeColor = Color.Black
+            tm.Start()
+        ElseIf st.Text = "問題表示" And M.Visible = False Then
+            M.Visible = True
+            MT.Visible = True
+            st.Text = "答え表示"
+            tm.Stop()
+        ElseIf M.Visible = True Then
+            st.Text = "暗記スタート"
+            tm.Stop()
+            K.Visible = True
+            KT.Visible = True
+            nokori.Visible = False
+            M.Visible = True
+            MT.Visible = True
+            My.Computer.Audio.Stop()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Same countdown, reveal and alarm as Timer1_Tick, for the slot whose counter is jikan(n).
+    ''' </summary>
+    Private Sub byouyomi(ByVal n As Integer, ByVal nokori As Label, ByVal M As Label, ByVal MT As TextBox, ByVal K As Label, ByVal KT As RichTextBox)
+        jikan(n) -= 1
+        If jikan(n) >= 0 Then
+            K.Visible = False
+            KT.Visible = False
+            nokori.Visible = True
+            M.Visible = False
+            MT.Visible = False
+            Dim span As TimeSpan = TimeSpan.FromSeconds(jikan(n))
+            nokori.Text = "残り：" & span.Hours & "時間" & span.Minutes & "分" & span.Seconds & "秒"
+        End If
+        If jikan(n) = -1 Then
+            nokori.ForeColor = Color.Red
+            Panel1.ScrollControlIntoView(M)
+            M.Visible = True
+            MT.Visible = True
+            If WindowState <> FormWindowState.Normal Then WindowState = FormWindowState.Normal
+            FileOpen(1, CurDir() & "\データ\setting.ini", OpenMode.Append)
+            FileClose(1)
+            Dim oto As String = ""
+            FileOpen(1, CurDir() & "\データ\setting.ini", OpenMode.Input)
+            If Not EOF(1) Then Input(1, oto)
+            FileClose(1)
+            If System.IO.File.Exists(oto) Then
+                My.Computer.Audio.Play(oto, AudioPlayMode.Background)
+            Else
+                My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Same steps as Button7_Click, for the slot of MT and KT.
+    ''' </summary>
+    Private Sub tuika(ByVal MT As TextBox, ByVal KT As RichTextBox)
+        If MT.Text <> "" Then
+            Dim M As String = MT.Text
+            If Not System.IO.File.Exists(CurDir() & "\データ\" & M & ".ini") Then
+                Dim x As Object = MsgBox("単語カードに追加します。よろしいですか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information + MsgBoxStyle.DefaultButton1, "確認")
+                If x = MsgBoxResult.Yes Then
+                    FileOpen(1, CurDir() & "\データ\List.ini", OpenMode.Append)
+                    WriteLine(1, M)
+                    FileClose(1)
+                    FileOpen(1, CurDir() & "\データ\" & M & ".ini", OpenMode.Append)
+                    Dim d1 As Date = "2009/1/1"
+                    WriteLine(1, DateDiff(DateInterval.Day, d1, k.Value) + 1)
+                    WriteLine(1, "1日前")
+                    WriteLine(1, KT.Text)
+                    WriteLine(1, "●")
+                    WriteLine(1, 1)
+                    FileClose(1)
+                    MT.Text = ""
+                    KT.Text = ""
+                    kazu = kazu + 1
+                    Lkazu.Text = kazu
+                End If
+            Else
+                MessageBox.Show("同じ名前の項目が存在します", "警告", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
+        Else
+            MessageBox.Show("文書を入力してください", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End If
+    End Sub
+
 End Class

@@ -126,6 +126,19 @@ owari: annzenn = 0
 		Form2.ShowDialog()
 	End Sub
 
+	Private Sub アラームToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles アラームToolStripMenuItem.Click
+        ' The chosen sound becomes the first value of setting.ini, which every TimerN_Tick reads.
+        If op.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            FileOpen(1, CurDir() & "\データ\setting.ini", OpenMode.Output)
+            WriteLine(1, op.FileName)
+            FileClose(1)
+        End If
+	End Sub
+
+	Private Sub 均等化ToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 均等化ToolStripMenuItem.Click
+		Dialog1.ShowDialog()
+	End Sub
+
 	Private Sub start6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles start6.Click
         ' The button's caption selects one of three steps: start the countdown, then show the
         ' question, then show everything and stop the alarm. After the alarm M6 is visible, so the
