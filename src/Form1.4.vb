@@ -170,8 +170,7 @@ Partial Public Class Form1
             WriteLine(1, sabun) '日付のデータ書き込み
             WriteLine(1, "１日前")
             WriteLine(1, ii) '解答欄書き込み
-            ' For the 1-day interval, any hiduke of 1 or more is marked ★.
-            If (hiduke >= 1) Then
+            If (hiduke > 1) Then
                 WriteLine(1, "★")
                 WriteLine(1, 1)
                 matigai()

@@ -52,6 +52,7 @@ Module Helpers
                     Dim f As Form1 = MyProject.Forms.Form1
                     f.Show()
                     body(f)
+                    Assert.Empty(steps)
                     answerer.Dispose()
                     f.Dispose()
                 Catch ex As Exception
@@ -59,8 +60,9 @@ Module Helpers
                 End Try
             End Sub)
         t.SetApartmentState(Threading.ApartmentState.STA)
+        t.IsBackground = True
         t.Start()
-        t.Join()
+        If Not t.Join(60000) Then failure = New TimeoutException("a dialog was left open")
         ChDir(Path.GetTempPath())
         Directory.Delete(folder, True)
         If failure IsNot Nothing Then Throw New Exception(failure.ToString())
