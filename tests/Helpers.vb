@@ -10,7 +10,7 @@ Module Helpers
     Private steps As New Queue(Of Action(Of Form))
     Private WithEvents answerer As Timer
     Private last As Form
-    ' The texts of every dialog answered: its title, labels and the text of its message.
+    ' Every dialog answered, as its title and its labels (Mono paints a message box's text itself).
     Friend Seen As New List(Of String)
 
     Function Data(ByVal name As String) As String
