@@ -13,7 +13,10 @@ Public Class Dialog1
         For n = 0 To ListBox1.Items.Count - 1
             Dim title As String = CType(ListBox1.Items.Item(n), String)
             Dim kaisuu As Integer
-            Dim hukusyuuhi, hukusyuusann, kadojoukyou As String
+            ' The optional fields start empty for each item, so a field that its file lacks is
+            ' written empty rather than taken over from the item before.
+            Dim hukusyuuhi As String, hukusyuusann As String = "", kadojoukyou As String = ""
+            toukeinohuerukazu = 0
             FileOpen(1, CurDir() & "\データ\" & title & ".ini", OpenMode.Input)
             Input(1, kaisuu)
             Input(1, hukusyuuhi)

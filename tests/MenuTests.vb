@@ -16,7 +16,8 @@ Public Class MenuTests
     End Sub
 
     ' Five overdue cards over 2 days: Dialog1 gives 2 more a day, so three land on the chosen day
-    ' and two on the next; the card due that day keeps its record.
+    ' and two on the next; the card due that day keeps its record. o5 has no answer, mark or
+    ' interval, and gets empty ones.
     <Fact>
     Sub SpreadingMovesOverdueCardsAndMarksThem()
         Dim T As Long = Today()
@@ -33,15 +34,14 @@ Public Class MenuTests
                         For Each c In {"o1", "o2", "o3"}
                             Assert.Equal(Card(T, label:="1日前（調整）"), File.ReadAllText(Data(c & ".ini")))
                         Next
-                        For Each c In {"o4", "o5"}
-                            Assert.Equal(Card(T + 1, label:="1日前（調整）"), File.ReadAllText(Data(c & ".ini")))
-                        Next
+                        Assert.Equal(Card(T + 1, label:="1日前（調整）"), File.ReadAllText(Data("o4.ini")))
+                        Assert.Equal(Card(T + 1, "", 0, "1日前（調整）", ""), File.ReadAllText(Data("o5.ini")))
                         Assert.Equal(Card(T), File.ReadAllText(Data("t.ini")))
                         Assert.True(f.Ltyouseityuu.Visible)
                         Assert.Equal("4", f.Lkyou.Text)
                         Assert.Equal("7", f.Lkazu.Text)
                     End Sub, "List.ini", List("o1", "o2", "o3", "o4", "o5", "t", "later"),
-                    "o1.ini", Card(T - 3), "o2.ini", Card(T - 3), "o3.ini", Card(T - 2), "o4.ini", Card(T - 2), "o5.ini", Card(T - 1),
+                    "o1.ini", Card(T - 3), "o2.ini", Card(T - 3), "o3.ini", Card(T - 2), "o4.ini", Card(T - 2), "o5.ini", T - 1 & vbCrLf & """1日前""" & vbCrLf,
                     "t.ini", Card(T), "later.ini", Card(T + 5))
     End Sub
 
