@@ -277,13 +277,14 @@ Partial Public Class Form1
             Else
                 MsgBox("答えのデータがありません", MsgBoxStyle.Exclamation, "お知らせ")
             End If
-            ' The mark and interval are read only together. When they are absent, hiduke keeps
-            ' whatever value it had before.
+            ' The mark and interval are read only together. When they are absent, there is no mark
+            ' and no last interval, so no interval counts as shorter than last time.
             If Not EOF(1) Then
                 Input(1, sirusi)
                 Input(1, hiduke)
             Else
                 sirusi = ""
+                hiduke = 0
             End If
             FileClose(1)
             ' Only ★ shows the forgotten note. ● or no mark clears it.

@@ -13,6 +13,7 @@ Public Class CardTests
                      "Pro.ini", "10" & vbCrLf & "8" & vbCrLf)
     End Sub
 
+    ' c has no mark and no interval: graded after a, it keeps none of a's three days.
     <Fact>
     Sub SelectingShowsAnswerLastIntervalAndForgottenMark()
         Dim T As Long = Today()
@@ -21,7 +22,12 @@ Public Class CardTests
                          Assert.Equal({"りんご", "３日前", "前回忘れていました"}, {f.Rkotae.Text, f.zennkai.Text, f.hosi.Text})
                          f.ListBox1.SelectedItem = "b"
                          Assert.Equal({"ans", "1日前", ""}, {f.Rkotae.Text, f.zennkai.Text, f.hosi.Text})
-                     End Sub, "List.ini", List("a", "b"), "a.ini", Card(T, "★", 3, "３日前", "りんご"), "b.ini", Card(T))
+                         f.ListBox1.SelectedItem = "a"
+                         f.ListBox1.SelectedItem = "c"
+                         f.Button13.PerformClick()
+                         Assert.Equal(Card(T + 1, "●", 1, "１日前", "x"), File.ReadAllText(Data("c.ini")))
+                     End Sub, "List.ini", List("a", "b", "c"), "a.ini", Card(T, "★", 3, "３日前", "りんご"), "b.ini", Card(T),
+                     "c.ini", T & vbCrLf & """1日前""" & vbCrLf & """x""" & vbCrLf)
     End Sub
 
     ' Each button grades a card whose last interval was longer (★, wrong) and one whose last
