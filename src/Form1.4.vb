@@ -353,9 +353,9 @@ Partial Public Class Form1
 
         If kuse = MsgBoxResult.Yes Then
 
-            ' Pro.ini is deleted before the three counts are zeroed. If it is missing, Kill raises
-            ' an error and the counts keep their values.
-            Kill(CurDir() & "\" & "データ" & "\" & "Pro.ini")
+            ' Pro.ini, when there is one, is deleted before the three counts are zeroed; a second
+            ' reset finds none.
+            If System.IO.File.Exists(CurDir() & "\" & "データ" & "\" & "Pro.ini") Then Kill(CurDir() & "\" & "データ" & "\" & "Pro.ini")
             kakuritu(0) = 0
             kakuritu(1) = 0
             kakuritu(2) = 0

@@ -144,6 +144,9 @@ Public Class CardTests
                          f.Button17.PerformClick()
                          Assert.Equal("0", f.Lkakuritu.Text)
                          Assert.False(File.Exists(Data("Pro.ini")))
+                         Answer(Press("Yes"))
+                         f.Button17.PerformClick()
+                         Assert.Equal("0", f.Lkakuritu.Text)
                      End Sub, "Pro.ini", "4" & vbCrLf & "3" & vbCrLf)
     End Sub
 
