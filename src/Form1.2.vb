@@ -141,7 +141,9 @@ Partial Public Class Form1
             M1 = MT1.Text
             ' The card file is named after the question text, so a duplicate question is rejected
             ' here.
-            If Not System.IO.File.Exists(CurDir() & "\データ\" & M1 & ".ini") Then
+            If M1.IndexOfAny(kinsimoji) >= 0 Then
+                MessageBox.Show("問題に使えない文字が含まれています", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            ElseIf Not System.IO.File.Exists(CurDir() & "\データ\" & M1 & ".ini") Then
                 Dim x As Object
                 x = MsgBox("単語カードに追加します。よろしいですか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information + MsgBoxStyle.DefaultButton1, "確認")
                 If x = MsgBoxResult.Yes Then

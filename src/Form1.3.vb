@@ -207,8 +207,10 @@ Partial Public Class Form1
                 Exit Sub
             End If
             moto = ListBox1.SelectedItem
+            If atarasii.IndexOfAny(kinsimoji) >= 0 Then
+                MsgBox("問題に使えない文字が含まれています", MsgBoxStyle.Exclamation, "注意")
             ' This also refuses a rename to the same name, since that file already exists.
-            If Not File.Exists(CurDir() + "\データ\" + atarasii + ".ini") Then
+            ElseIf Not File.Exists(CurDir() + "\データ\" + atarasii + ".ini") Then
                 Me.Cursor = Cursors.WaitCursor
                 ' The new name is appended before the rebuild, so it passes the -1 filter and is
                 ' kept.

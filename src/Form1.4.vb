@@ -587,7 +587,9 @@ Partial Public Class Form1
     Private Sub tuika(ByVal MT As TextBox, ByVal KT As RichTextBox)
         If MT.Text <> "" Then
             Dim M As String = MT.Text
-            If Not System.IO.File.Exists(CurDir() & "\データ\" & M & ".ini") Then
+            If M.IndexOfAny(kinsimoji) >= 0 Then
+                MessageBox.Show("問題に使えない文字が含まれています", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            ElseIf Not System.IO.File.Exists(CurDir() & "\データ\" & M & ".ini") Then
                 Dim x As Object = MsgBox("単語カードに追加します。よろしいですか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information + MsgBoxStyle.DefaultButton1, "確認")
                 If x = MsgBoxResult.Yes Then
                     FileOpen(1, CurDir() & "\データ\List.ini", OpenMode.Append)

@@ -4,7 +4,9 @@ Partial Public Class Form1
 	Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
         If MT5.Text <> "" Then
             Dim a As String = MT5.Text
-            If System.IO.File.Exists(CurDir() & "\データ\" & a & ".ini") = False Then
+            If a.IndexOfAny(kinsimoji) >= 0 Then
+                MessageBox.Show("問題に使えない文字が含まれています", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            ElseIf System.IO.File.Exists(CurDir() & "\データ\" & a & ".ini") = False Then
                 Dim henji As Object = MsgBox("単語カードに追加します。よろしいですか？", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "確認")
                 If henji = MsgBoxResult.Yes Then
                     ' The name goes into List.ini before its card file is written;
@@ -214,7 +216,9 @@ owari: annzenn = 0
 	Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If MT6.Text <> "" Then
             Dim a As String = MT6.Text
-            If System.IO.File.Exists(CurDir() & "\データ\" & a & ".ini") = False Then
+            If a.IndexOfAny(kinsimoji) >= 0 Then
+                MessageBox.Show("問題に使えない文字が含まれています", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            ElseIf System.IO.File.Exists(CurDir() & "\データ\" & a & ".ini") = False Then
                 Dim henji As Object = MsgBox("単語カードに追加します。よろしいですか？", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "確認")
                 If henji = MsgBoxResult.Yes Then
                     FileOpen(1, CurDir() & "\データ\List.ini", OpenMode.Append)

@@ -12,7 +12,9 @@ Partial Public Class Form1
             p = MT7.Text
             ' An existing card file with this name counts as a duplicate. This is the only
             ' duplicate check, and List.ini is not searched.
-            If System.IO.File.Exists(Environment.CurrentDirectory & "\データ\" & p & ".ini") = False Then
+            If p.IndexOfAny(kinsimoji) >= 0 Then
+                MessageBox.Show("問題に使えない文字が含まれています", "注意", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            ElseIf System.IO.File.Exists(Environment.CurrentDirectory & "\データ\" & p & ".ini") = False Then
                 Dim result As Object = MsgBox("単語カードに追加します。よろしいですか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "確認")
                 If result = MsgBoxResult.Yes Then
                     '新規保存のため追記
@@ -151,7 +153,9 @@ Partial Public Class Form1
         If MT8.Text <> "" Then
             Dim p As String
             p = MT8.Text
-            If System.IO.File.Exists(Environment.CurrentDirectory & "\データ\" & p & ".ini") = False Then
+            If p.IndexOfAny(kinsimoji) >= 0 Then
+                MessageBox.Show("問題に使えない文字が含まれています", "注意", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            ElseIf System.IO.File.Exists(Environment.CurrentDirectory & "\データ\" & p & ".ini") = False Then
                 Dim result As Object = MsgBox("単語カードに追加します。よろしいですか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "確認")
                 If result = MsgBoxResult.Yes Then
                     '新規保存のため追記
@@ -267,7 +271,9 @@ Partial Public Class Form1
         If MT9.Text <> "" Then
             Dim p As String
             p = MT9.Text
-            If System.IO.File.Exists(Environment.CurrentDirectory & "\データ\" & p & ".ini") = False Then
+            If p.IndexOfAny(kinsimoji) >= 0 Then
+                MessageBox.Show("問題に使えない文字が含まれています", "注意", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            ElseIf System.IO.File.Exists(Environment.CurrentDirectory & "\データ\" & p & ".ini") = False Then
                 Dim result As Object = MsgBox("単語カードに追加します。よろしいですか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "確認")
                 If result = MsgBoxResult.Yes Then
                     '新規保存のため追記
@@ -381,7 +387,9 @@ Partial Public Class Form1
         If MT10.Text <> "" Then
             Dim p As String
             p = MT10.Text
-            If System.IO.File.Exists(Environment.CurrentDirectory & "\データ\" & p & ".ini") = False Then
+            If p.IndexOfAny(kinsimoji) >= 0 Then
+                MessageBox.Show("問題に使えない文字が含まれています", "注意", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            ElseIf System.IO.File.Exists(Environment.CurrentDirectory & "\データ\" & p & ".ini") = False Then
                 Dim result As Object = MsgBox("単語カードに追加します。よろしいですか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "確認")
                 If result = MsgBoxResult.Yes Then
                     '新規保存のため追記

@@ -63,6 +63,7 @@ Public Class CardTests
                     End Sub, files.ToArray())
     End Sub
 
+    ' A name with a slash can't name a card file, so it is refused like an existing one.
     <Fact>
     Sub RenameFollowsTheNewNameAndRefusesAnExistingOneOrCancel()
         Dim T As Long = Today()
@@ -77,6 +78,9 @@ Public Class CardTests
                          Answer(Press("OK", "b"), Press("OK"))
                          Raise(f.ListBox1, "OnDoubleClick")
                          Assert.Equal("警告", Seen.Last())
+                         Answer(Press("OK", "x/y"), Press("OK"))
+                         Raise(f.ListBox1, "OnDoubleClick")
+                         Assert.Equal("注意", Seen.Last())
                          Answer(Press("Cancel"))
                          Raise(f.ListBox1, "OnDoubleClick")
                          Assert.Equal({"c", "b"}, f.ListBox1.Items.Cast(Of String))
