@@ -436,19 +436,23 @@ Partial Public Class Form1
             FileClose(1)
 
             FileOpen(1, CurDir() & "\" & "データ" & "\" & "setting.ini", OpenMode.Input)
-            ' The first value in setting.ini is a sound file path. An empty file, or a path that
-            ' does not exist, falls back to the Asterisk system sound.
-            If Not EOF(1) Then
-                Input(1, testLoopsPerRunSetting)
-                If System.IO.File.Exists(testLoopsPerRunSetting) = True Then
-                    My.Computer.Audio.Play(testLoopsPerRunSetting, AudioPlayMode.Background)
+            ' Finally closes file 1 even when Play refuses the sound file.
+            Try
+                ' The first value in setting.ini is a sound file path. An empty file, or a path that
+                ' does not exist, falls back to the Asterisk system sound.
+                If Not EOF(1) Then
+                    Input(1, testLoopsPerRunSetting)
+                    If System.IO.File.Exists(testLoopsPerRunSetting) = True Then
+                        My.Computer.Audio.Play(testLoopsPerRunSetting, AudioPlayMode.Background)
+                    Else
+                        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
+                    End If
                 Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
                 End If
-            Else
-                My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
-            End If
-            FileClose(1)
+            Finally
+                FileClose(1)
+            End Try
         End If
 
     End Sub

@@ -197,19 +197,23 @@ owari: annzenn = 0
             FileClose(1)
             Dim outragefile As String
             FileOpen(1, CurDir() & "\データ\" & "setting.ini", OpenMode.Input)
-            If EOF(1) = False Then
-                ' The first value is taken as a sound file path; a path to a missing file also
-                ' falls back to the Asterisk sound.
-                Input(1, outragefile)
-                If System.IO.File.Exists(outragefile) Then
-                    My.Computer.Audio.Play(outragefile, AudioPlayMode.Background)
+            ' Finally closes file 1 even when Play refuses the sound file.
+            Try
+                If EOF(1) = False Then
+                    ' The first value is taken as a sound file path; a path to a missing file also
+                    ' falls back to the Asterisk sound.
+                    Input(1, outragefile)
+                    If System.IO.File.Exists(outragefile) Then
+                        My.Computer.Audio.Play(outragefile, AudioPlayMode.Background)
+                    Else
+                        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
+                    End If
                 Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
                 End If
-            Else
-                My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
-            End If
-            FileClose(1)
+            Finally
+                FileClose(1)
+            End Try
         End If
 	End Sub
 
@@ -301,17 +305,21 @@ owari: annzenn = 0
             FileClose(1)
             Dim outragefile As String
             FileOpen(1, CurDir() & "\データ\" & "setting.ini", OpenMode.Input)
-            If EOF(1) = False Then
-                Input(1, outragefile)
-                If System.IO.File.Exists(outragefile) Then
-                    My.Computer.Audio.Play(outragefile, AudioPlayMode.Background)
+            ' Finally closes file 1 even when Play refuses the sound file.
+            Try
+                If EOF(1) = False Then
+                    Input(1, outragefile)
+                    If System.IO.File.Exists(outragefile) Then
+                        My.Computer.Audio.Play(outragefile, AudioPlayMode.Background)
+                    Else
+                        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
+                    End If
                 Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
                 End If
-            Else
-                My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
-            End If
-            FileClose(1)
+            Finally
+                FileClose(1)
+            End Try
         End If
 	End Sub
 

@@ -128,22 +128,26 @@ Partial Public Class Form1
             FileOpen(1, Environment.CurrentDirectory & "\データ\setting.ini", OpenMode.Append)
             FileClose(1)
             FileOpen(1, Environment.CurrentDirectory & "\データ\setting.ini", OpenMode.Input)
-            ' The first field of setting.ini is the alarm sound path. An empty file, or a path
-            ' that does not exist, falls back to the Asterisk system sound.
-            If Not EOF(1) Then
-                Dim file As String
-                Input(1, file)
-                If System.IO.File.Exists(file) Then
-                    ' Background play returns at once, and the reset branch of the start button
-                    ' stops it with Audio.Stop.
-                    My.Computer.Audio.Play(file, AudioPlayMode.Background)
+            ' Finally closes file 1 even when Play refuses the sound file.
+            Try
+                ' The first field of setting.ini is the alarm sound path. An empty file, or a path
+                ' that does not exist, falls back to the Asterisk system sound.
+                If Not EOF(1) Then
+                    Dim file As String
+                    Input(1, file)
+                    If System.IO.File.Exists(file) Then
+                        ' Background play returns at once, and the reset branch of the start button
+                        ' stops it with Audio.Stop.
+                        My.Computer.Audio.Play(file, AudioPlayMode.Background)
+                    Else
+                        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
+                    End If
                 Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
                 End If
-            Else
-                My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
-            End If
-            FileClose(1)
+            Finally
+                FileClose(1)
+            End Try
         End If
     End Sub
     ''' <summary>
@@ -250,18 +254,22 @@ Partial Public Class Form1
             FileOpen(1, Environment.CurrentDirectory & "\データ\setting.ini", OpenMode.Append)
             FileClose(1)
             FileOpen(1, Environment.CurrentDirectory & "\データ\setting.ini", OpenMode.Input)
-            If Not EOF(1) Then
-                Dim file As String
-                Input(1, file)
-                If System.IO.File.Exists(file) Then
-                    My.Computer.Audio.Play(file, AudioPlayMode.Background)
+            ' Finally closes file 1 even when Play refuses the sound file.
+            Try
+                If Not EOF(1) Then
+                    Dim file As String
+                    Input(1, file)
+                    If System.IO.File.Exists(file) Then
+                        My.Computer.Audio.Play(file, AudioPlayMode.Background)
+                    Else
+                        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
+                    End If
                 Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
                 End If
-            Else
-                My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
-            End If
-            FileClose(1)
+            Finally
+                FileClose(1)
+            End Try
         End If
     End Sub
     ''' <summary>
@@ -366,18 +374,22 @@ Partial Public Class Form1
             FileOpen(1, Environment.CurrentDirectory & "\データ\setting.ini", OpenMode.Append)
             FileClose(1)
             FileOpen(1, Environment.CurrentDirectory & "\データ\setting.ini", OpenMode.Input)
-            If Not EOF(1) Then
-                Dim file As String
-                Input(1, file)
-                If System.IO.File.Exists(file) Then
-                    My.Computer.Audio.Play(file, AudioPlayMode.Background)
+            ' Finally closes file 1 even when Play refuses the sound file.
+            Try
+                If Not EOF(1) Then
+                    Dim file As String
+                    Input(1, file)
+                    If System.IO.File.Exists(file) Then
+                        My.Computer.Audio.Play(file, AudioPlayMode.Background)
+                    Else
+                        My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
+                    End If
                 Else
                     My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
                 End If
-            Else
-                My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
-            End If
-            FileClose(1)
+            Finally
+                FileClose(1)
+            End Try
         End If
     End Sub
     ''' <summary>
