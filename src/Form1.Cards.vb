@@ -245,7 +245,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button2_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim x As Object
         x = MsgBox("全ての項目を削除します。よろしいですか？", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "削除")
         If x = MsgBoxResult.Yes Then

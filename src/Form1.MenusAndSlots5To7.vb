@@ -10,7 +10,7 @@ Partial Public Class Form1
                 Dim henji As Object = MsgBox("単語カードに追加します。よろしいですか？", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "確認")
                 If henji = MsgBoxResult.Yes Then
                     ' The name goes into List.ini before its card file is written;
-                    ' Button18_Click_1 expects every listed name to have one.
+                    ' Button18_Click expects every listed name to have one.
                     FileOpen(1, CurDir() & "\データ\List.ini", OpenMode.Append)
                     WriteLine(1, MT5.Text)
                     FileClose(1)
@@ -26,7 +26,7 @@ Partial Public Class Form1
                     Dim nissuu As Long = DateDiff(DateInterval.Day, dateA, k.Value)
                     nissuu = nissuu + 1
                     ' Card file layout: day number, "1日前", answer text, "●", 1. The first value
-                    ' must stay numeric because the rebuild in Button18_Click_1 reads it as a Long
+                    ' must stay numeric because the rebuild in Button18_Click reads it as a Long
                     ' and treats -1 as deleted.
                     WriteLine(1, nissuu)
                     WriteLine(1, "1日前")
@@ -47,7 +47,7 @@ Partial Public Class Form1
         End If
 	End Sub
 
-	Private Sub Button18_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
+	Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
         annzenn = 1
         ' annzenn is 1 while this handler runs; every exit path, the no-selection case included,
         ' reaches owari and resets it to 0.
@@ -217,7 +217,7 @@ owari: annzenn = 0
         End If
 	End Sub
 
-	Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+	Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If MT6.Text <> "" Then
             Dim a As String = MT6.Text
             If a.IndexOfAny(kinsimoji) >= 0 Then

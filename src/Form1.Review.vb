@@ -61,7 +61,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same steps as Button1_Click with a 90-day interval.
     ''' </summary>
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button34.Click
+    Private Sub Button34_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button34.Click
         annzenn = 1
         If ListBox1.SelectedItem <> "" Then
             Dim namae As String
@@ -104,7 +104,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same steps as Button1_Click with a 180-day interval.
     ''' </summary>
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button35.Click
+    Private Sub Button35_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button35.Click
         annzenn = 1
         If ListBox1.SelectedItem <> "" Then
             Dim namae As String
@@ -147,7 +147,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same steps as Button1_Click with a 365-day interval.
     ''' </summary>
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button36.Click
+    Private Sub Button36_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button36.Click
         annzenn = 1
         If ListBox1.SelectedItem <> "" Then
             Dim namae As String

@@ -57,7 +57,7 @@ Partial Public Class Form1
         End If
         annzenn = 0
     End Sub
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button32.Click
+    Private Sub Button32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button32.Click
 
         Dim ii As String
         Dim jj As String
@@ -104,7 +104,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button33.Click
+    Private Sub Button33_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button33.Click
 
         Dim ii As String
         Dim jj As String
@@ -255,7 +255,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
+    Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
 
         Dim ii As String
         Dim jj As String
@@ -301,7 +301,7 @@ Partial Public Class Form1
         annzenn = 0
     End Sub
 
-    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button31.Click
+    Private Sub Button31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button31.Click
 
         Dim ii As String
         Dim jj As String
@@ -365,7 +365,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles start1.Click
+    Private Sub start1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles start1.Click
         ' The button text holds the state. 暗記スタート starts the countdown. 問題表示 with the question
         ' hidden reveals it early and stops the timer. Once M1 is visible, the next click shows
         ' the answer and stops the alarm.
@@ -458,7 +458,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub Button19_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles start2.Click
+    Private Sub start2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles start2.Click
         ' Same state cycle as start1, using jikan(1), Timer2, M2/MT2 and K2/KT2.
         If Timer2.Enabled = False And start2.Text = "暗記スタート" Then
             jikan(1) = hun2.Value * 60
@@ -517,7 +517,7 @@ Partial Public Class Form1
         tuika(MT2, KT2)
     End Sub
 
-    Private Sub Button19_Click_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
+    Private Sub Button19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button19.Click
         tuika(MT3, KT3)
     End Sub
 

@@ -6,7 +6,7 @@ Partial Public Class Form1
     ''' Saves the card typed in MT7 and KT7. MT7 becomes both the List.ini entry and the card's file
     ''' name, so it must be a valid file name.
     ''' </summary>
-    Private Sub Button4_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         If MT7.Text <> "" Then
             Dim p As String
             p = MT7.Text
@@ -153,7 +153,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same save steps as Button4, for the MT8 and KT8 card.
     ''' </summary>
-    Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         If MT8.Text <> "" Then
             Dim p As String
             p = MT8.Text
@@ -275,7 +275,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same save steps as Button4, for the MT9 and KT9 card.
     ''' </summary>
-    Private Sub Button12_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         If MT9.Text <> "" Then
             Dim p As String
             p = MT9.Text
@@ -395,7 +395,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Same save steps as Button4, for the MT10 and KT10 card.
     ''' </summary>
-    Private Sub Button15_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         If MT10.Text <> "" Then
             Dim p As String
             p = MT10.Text
