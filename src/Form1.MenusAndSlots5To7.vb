@@ -177,10 +177,8 @@ owari: annzenn = 0
             Lnokori6.Visible = True
             M6.Visible = False
             MT6.Visible = False
-            Dim toki3 As DateTimeOffset = DateTime.Now
             ' span is exactly jikan(5) seconds, so 3725 reads 1時間2分5秒.
-            Dim toki4 As DateTimeOffset = toki3.AddSeconds(jikan(5))
-            Dim span As TimeSpan = toki4.Subtract(toki3)
+            Dim span As TimeSpan = TimeSpan.FromSeconds(jikan(5))
             Lnokori6.Text = "残り：" & span.Hours & "時間" & span.Minutes & "分" & span.Seconds & "秒"
         End If
         ' The count reaches -1 one tick after the label shows 0. The timer keeps running, so the
@@ -290,9 +288,7 @@ owari: annzenn = 0
             Lnokori7.Visible = True
             M7.Visible = False
             MT7.Visible = False
-            Dim toki3 As DateTimeOffset = DateTime.Now
-            Dim toki4 As DateTimeOffset = toki3.AddSeconds(jikan(6))
-            Dim span As TimeSpan = toki4.Subtract(toki3)
+            Dim span As TimeSpan = TimeSpan.FromSeconds(jikan(6))
             Lnokori7.Text = "残り：" & span.Hours & "時間" & span.Minutes & "分" & span.Seconds & "秒"
         End If
         If jikan(6) = -1 Then

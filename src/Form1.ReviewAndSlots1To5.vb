@@ -409,9 +409,7 @@ Partial Public Class Form1
             Lnokori.Visible = True
             M1.Visible = False
             MT1.Visible = False
-            Dim dtoffsetTime As DateTimeOffset = DateTime.Now
-            Dim dtoffsetTimeAddSecond As DateTimeOffset = dtoffsetTime.AddSeconds(jikan(0))
-            Dim secondDiff As TimeSpan = dtoffsetTimeAddSecond.Subtract(dtoffsetTime)
+            Dim secondDiff As TimeSpan = TimeSpan.FromSeconds(jikan(0))
             ' For example, 125 left shows 0時間2分5秒. Hours is only the hours part of the TimeSpan,
             ' so 24 hours or more drops the whole days.
             Lnokori.Text = "残り：" & secondDiff.Hours & "時間" & secondDiff.Minutes & "分" & secondDiff.Seconds & "秒"

@@ -104,12 +104,9 @@ Partial Public Class Form1
             Lnokori8.Visible = True
             M8.Visible = False
             MT8.Visible = False
-            ' AddSeconds then Subtract gives back exactly jikan(8) seconds as a TimeSpan, so 3725
-            ' shows 1時間2分5秒. Hours is the hour component only, so 24 hours or more loses the whole
-            ' days.
-            Dim Now As DateTimeOffset = DateTime.Now
-            Dim FutureTime As DateTimeOffset = Now.AddSeconds(jikan(8))
-            Dim SpanTime As TimeSpan = FutureTime.Subtract(Now)
+            ' The TimeSpan holds exactly jikan(8) seconds, so 3725 shows 1時間2分5秒. Hours is the hour
+            ' component only, so 24 hours or more loses the whole days.
+            Dim SpanTime As TimeSpan = TimeSpan.FromSeconds(jikan(8))
             Lnokori8.Text = "残り：" & SpanTime.Hours & "時間" & SpanTime.Minutes & "分" & SpanTime.Seconds & "秒"
         End If
         ' Only this one tick raises the alarm. The timer keeps running and the count goes below -1
@@ -238,9 +235,7 @@ Partial Public Class Form1
             Lnokori9.Visible = True
             M9.Visible = False
             MT9.Visible = False
-            Dim Now As DateTimeOffset = DateTime.Now
-            Dim FutureTime As DateTimeOffset = Now.AddSeconds(jikan(9))
-            Dim SpanTime As TimeSpan = FutureTime.Subtract(Now)
+            Dim SpanTime As TimeSpan = TimeSpan.FromSeconds(jikan(9))
             Lnokori9.Text = "残り：" & SpanTime.Hours & "時間" & SpanTime.Minutes & "分" & SpanTime.Seconds & "秒"
         End If
         If jikan(9) = -1 Then
@@ -358,9 +353,7 @@ Partial Public Class Form1
             Lnokori10.Visible = True
             M10.Visible = False
             MT10.Visible = False
-            Dim Now As DateTimeOffset = DateTime.Now
-            Dim FutureTime As DateTimeOffset = Now.AddSeconds(jikan(10))
-            Dim SpanTime As TimeSpan = FutureTime.Subtract(Now)
+            Dim SpanTime As TimeSpan = TimeSpan.FromSeconds(jikan(10))
             Lnokori10.Text = "残り：" & SpanTime.Hours & "時間" & SpanTime.Minutes & "分" & SpanTime.Seconds & "秒"
         End If
         If jikan(10) = -1 Then
