@@ -193,16 +193,16 @@ owari: annzenn = 0
             ' below cannot fail. An empty file falls back to the system sound.
             FileOpen(1, CurDir() & "\データ\" & "setting.ini", OpenMode.Append)
             FileClose(1)
-            Dim outragefile As String
+            Dim file As String
             FileOpen(1, CurDir() & "\データ\" & "setting.ini", OpenMode.Input)
             ' Finally closes file 1 even when Play refuses the sound file.
             Try
                 If EOF(1) = False Then
                     ' The first value is taken as a sound file path; a path to a missing file also
                     ' falls back to the Asterisk sound.
-                    Input(1, outragefile)
-                    If System.IO.File.Exists(outragefile) Then
-                        My.Computer.Audio.Play(outragefile, AudioPlayMode.Background)
+                    Input(1, file)
+                    If System.IO.File.Exists(file) Then
+                        My.Computer.Audio.Play(file, AudioPlayMode.Background)
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
                     End If
@@ -299,14 +299,14 @@ owari: annzenn = 0
             If WindowState <> FormWindowState.Normal Then WindowState = FormWindowState.Normal
             FileOpen(1, CurDir() & "\データ\" & "setting.ini", OpenMode.Append)
             FileClose(1)
-            Dim outragefile As String
+            Dim file As String
             FileOpen(1, CurDir() & "\データ\" & "setting.ini", OpenMode.Input)
             ' Finally closes file 1 even when Play refuses the sound file.
             Try
                 If EOF(1) = False Then
-                    Input(1, outragefile)
-                    If System.IO.File.Exists(outragefile) Then
-                        My.Computer.Audio.Play(outragefile, AudioPlayMode.Background)
+                    Input(1, file)
+                    If System.IO.File.Exists(file) Then
+                        My.Computer.Audio.Play(file, AudioPlayMode.Background)
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
                     End If

@@ -399,7 +399,7 @@ Partial Public Class Form1
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
 
-        Dim testLoopsPerRunSetting As String
+        Dim file As String
         jikan(0) -= 1
         '↑呼び出し時間 -1 のループです
         If jikan(0) >= 0 Then
@@ -439,9 +439,9 @@ Partial Public Class Form1
                 ' The first value in setting.ini is a sound file path. An empty file, or a path that
                 ' does not exist, falls back to the Asterisk system sound.
                 If Not EOF(1) Then
-                    Input(1, testLoopsPerRunSetting)
-                    If System.IO.File.Exists(testLoopsPerRunSetting) = True Then
-                        My.Computer.Audio.Play(testLoopsPerRunSetting, AudioPlayMode.Background)
+                    Input(1, file)
+                    If System.IO.File.Exists(file) = True Then
+                        My.Computer.Audio.Play(file, AudioPlayMode.Background)
                     Else
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
                     End If
