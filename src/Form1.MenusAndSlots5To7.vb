@@ -52,8 +52,8 @@ Partial Public Class Form1
         ' annzenn is 1 while this handler runs; every exit path, the no-selection case included,
         ' reaches owari and resets it to 0.
         If ListBox1.SelectedItem = "" Then MsgBox("項目を選択してください", MsgBoxStyle.Exclamation, "注意") : GoTo owari
-        Dim a = MsgBox("選択している項目を一旦削除し、問題に移動します。よろしいですか？", MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation, "削除")
-        If a = MsgBoxResult.Yes Then
+        Dim x = MsgBox("選択している項目を一旦削除し、問題に移動します。よろしいですか？", MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation, "削除")
+        If x = MsgBoxResult.Yes Then
             Dim be As Integer = 0
             Dim kmoti As String = ListBox1.SelectedItem
             ' Slots are tried from 1 to 10 and the first empty one takes the card; slots 2 to 10

@@ -347,11 +347,11 @@ Partial Public Class Form1
     End Sub
     Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
 
-        Dim kuse As Object
+        Dim x As Object
 
-        kuse = MsgBox("確率をリセットします。よろしいですか？", MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation, "削除")
+        x = MsgBox("確率をリセットします。よろしいですか？", MsgBoxStyle.YesNo + MsgBoxStyle.Exclamation, "削除")
 
-        If kuse = MsgBoxResult.Yes Then
+        If x = MsgBoxResult.Yes Then
 
             ' Pro.ini, when there is one, is deleted before the three counts are zeroed; a second
             ' reset finds none.
