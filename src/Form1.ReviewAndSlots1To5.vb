@@ -3,18 +3,18 @@ Partial Public Class Form1
 
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
 
-        Dim ii As String
-        Dim jj As String
+        Dim kotae As String
+        Dim namae As String
         annzenn = 1
         ' With no selection, SelectedItem is Nothing, which compares equal to "" here, so the
         ' message is shown and no file is touched.
         If ListBox1.SelectedItem <> "" Then '項目が選択されているかを判断している
-            jj = ListBox1.SelectedItem
-            ii = Rkotae.Text
+            namae = ListBox1.SelectedItem
+            kotae = Rkotae.Text
             ' Deleting first means the Append below writes a file that holds only this record.
             ' Kill raises an error if the word's file does not exist.
-            Kill(CurDir() & "\" & "データ" & "\" & jj & ".ini")
-            FileOpen(1, CurDir() & "\" & "データ" & "\" & jj & ".ini", OpenMode.Append)
+            Kill(CurDir() & "\" & "データ" & "\" & namae & ".ini")
+            FileOpen(1, CurDir() & "\" & "データ" & "\" & namae & ".ini", OpenMode.Append)
 
             Dim dt As Date
             Dim sabun As Long
@@ -28,7 +28,7 @@ Partial Public Class Form1
             ' in days.
             WriteLine(1, sabun) '日付のデータ書き込み
             WriteLine(1, "６日前")
-            WriteLine(1, ii) '解答欄書き込み
+            WriteLine(1, kotae) '解答欄書き込み
             ' ★ goes with matigai when hiduke is greater than the chosen interval; ● goes with
             ' seikai otherwise.
             If (hiduke > 6) Then
@@ -59,14 +59,14 @@ Partial Public Class Form1
     End Sub
     Private Sub Button32_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button32.Click
 
-        Dim ii As String
-        Dim jj As String
+        Dim kotae As String
+        Dim namae As String
         annzenn = 1
         If ListBox1.SelectedItem <> "" Then '項目が選択されているかを判断している
-            jj = ListBox1.SelectedItem
-            ii = Rkotae.Text
-            Kill(CurDir() & "\" & "データ" & "\" & jj & ".ini")
-            FileOpen(1, CurDir() & "\" & "データ" & "\" & jj & ".ini", OpenMode.Append)
+            namae = ListBox1.SelectedItem
+            kotae = Rkotae.Text
+            Kill(CurDir() & "\" & "データ" & "\" & namae & ".ini")
+            FileOpen(1, CurDir() & "\" & "データ" & "\" & namae & ".ini", OpenMode.Append)
 
             Dim dt As Date
             Dim sabun As Long
@@ -77,7 +77,7 @@ Partial Public Class Form1
             sabun = sabun + 30
             WriteLine(1, sabun) '日付のデータ書き込み
             WriteLine(1, "１ヶ月前")
-            WriteLine(1, ii) '解答欄書き込み
+            WriteLine(1, kotae) '解答欄書き込み
             If (hiduke > 30) Then
                 WriteLine(1, "★")
                 WriteLine(1, 30)
@@ -106,14 +106,14 @@ Partial Public Class Form1
 
     Private Sub Button33_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button33.Click
 
-        Dim ii As String
-        Dim jj As String
+        Dim kotae As String
+        Dim namae As String
         annzenn = 1
         If ListBox1.SelectedItem <> "" Then '項目が選択されているかを判断している
-            jj = ListBox1.SelectedItem
-            ii = Rkotae.Text
-            Kill(CurDir() & "\" & "データ" & "\" & jj & ".ini")
-            FileOpen(1, CurDir() & "\" & "データ" & "\" & jj & ".ini", OpenMode.Append)
+            namae = ListBox1.SelectedItem
+            kotae = Rkotae.Text
+            Kill(CurDir() & "\" & "データ" & "\" & namae & ".ini")
+            FileOpen(1, CurDir() & "\" & "データ" & "\" & namae & ".ini", OpenMode.Append)
 
             Dim dt As Date
             Dim sabun As Long
@@ -123,7 +123,7 @@ Partial Public Class Form1
             sabun = sabun + 60
             WriteLine(1, sabun) '日付のデータ書き込み
             WriteLine(1, "２ヶ月前")
-            WriteLine(1, ii) '解答欄書き込み
+            WriteLine(1, kotae) '解答欄書き込み
             If (hiduke > 60) Then
                 WriteLine(1, "★")
                 WriteLine(1, 60)
@@ -152,14 +152,14 @@ Partial Public Class Form1
 
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
 
-        Dim ii As String
-        Dim jj As String
+        Dim kotae As String
+        Dim namae As String
         annzenn = 1
         If ListBox1.SelectedItem <> "" Then '項目が選択されているかを判断している
-            jj = ListBox1.SelectedItem
-            ii = Rkotae.Text
-            Kill(CurDir() & "\" & "データ" & "\" & jj & ".ini")
-            FileOpen(1, CurDir() & "\" & "データ" & "\" & jj & ".ini", OpenMode.Append)
+            namae = ListBox1.SelectedItem
+            kotae = Rkotae.Text
+            Kill(CurDir() & "\" & "データ" & "\" & namae & ".ini")
+            FileOpen(1, CurDir() & "\" & "データ" & "\" & namae & ".ini", OpenMode.Append)
 
             Dim dt As Date
             Dim sabun As Long
@@ -169,7 +169,7 @@ Partial Public Class Form1
             sabun = sabun + 1
             WriteLine(1, sabun) '日付のデータ書き込み
             WriteLine(1, "１日前")
-            WriteLine(1, ii) '解答欄書き込み
+            WriteLine(1, kotae) '解答欄書き込み
             If (hiduke > 1) Then
                 WriteLine(1, "★")
                 WriteLine(1, 1)
@@ -197,14 +197,14 @@ Partial Public Class Form1
 
     Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
 
-        Dim ii As String
-        Dim jj As String
+        Dim kotae As String
+        Dim namae As String
         annzenn = 1
         If ListBox1.SelectedItem <> "" Then '項目が選択されているかを判断している
-            jj = ListBox1.SelectedItem
-            ii = Rkotae.Text
-            Kill(CurDir() & "\" & "データ" & "\" & jj & ".ini")
-            FileOpen(1, CurDir() & "\" & "データ" & "\" & jj & ".ini", OpenMode.Append)
+            namae = ListBox1.SelectedItem
+            kotae = Rkotae.Text
+            Kill(CurDir() & "\" & "データ" & "\" & namae & ".ini")
+            FileOpen(1, CurDir() & "\" & "データ" & "\" & namae & ".ini", OpenMode.Append)
 
             Dim dt As Date
             Dim sabun As Long
@@ -215,7 +215,7 @@ Partial Public Class Form1
             WriteLine(1, sabun) '日付のデータ書き込み
             WriteLine(1, "２日前")
 
-            WriteLine(1, ii) '解答欄書き込み
+            WriteLine(1, kotae) '解答欄書き込み
             If (hiduke > 2) Then
                 WriteLine(1, "★")
                 WriteLine(1, 2)
@@ -257,14 +257,14 @@ Partial Public Class Form1
 
     Private Sub Button30_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button30.Click
 
-        Dim ii As String
-        Dim jj As String
+        Dim kotae As String
+        Dim namae As String
         annzenn = 1
         If ListBox1.SelectedItem <> "" Then '項目が選択されているかを判断している
-            jj = ListBox1.SelectedItem
-            ii = Rkotae.Text
-            Kill(CurDir() & "\" & "データ" & "\" & jj & ".ini")
-            FileOpen(1, CurDir() & "\" & "データ" & "\" & jj & ".ini", OpenMode.Append)
+            namae = ListBox1.SelectedItem
+            kotae = Rkotae.Text
+            Kill(CurDir() & "\" & "データ" & "\" & namae & ".ini")
+            FileOpen(1, CurDir() & "\" & "データ" & "\" & namae & ".ini", OpenMode.Append)
 
             Dim dt As Date
             Dim sabun As Long
@@ -274,7 +274,7 @@ Partial Public Class Form1
             sabun = sabun + 14
             WriteLine(1, sabun) '日付のデータ書き込み
             WriteLine(1, "２週間前")
-            WriteLine(1, ii) '解答欄書き込み
+            WriteLine(1, kotae) '解答欄書き込み
             If (hiduke > 14) Then
                 WriteLine(1, "★")
                 WriteLine(1, 14)
@@ -303,14 +303,14 @@ Partial Public Class Form1
 
     Private Sub Button31_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button31.Click
 
-        Dim ii As String
-        Dim jj As String
+        Dim kotae As String
+        Dim namae As String
         annzenn = 1
         If ListBox1.SelectedItem <> "" Then '項目が選択されているかを判断している
-            jj = ListBox1.SelectedItem
-            ii = Rkotae.Text
-            Kill(CurDir() & "\" & "データ" & "\" & jj & ".ini")
-            FileOpen(1, CurDir() & "\" & "データ" & "\" & jj & ".ini", OpenMode.Append)
+            namae = ListBox1.SelectedItem
+            kotae = Rkotae.Text
+            Kill(CurDir() & "\" & "データ" & "\" & namae & ".ini")
+            FileOpen(1, CurDir() & "\" & "データ" & "\" & namae & ".ini", OpenMode.Append)
 
             Dim dt As Date
             Dim sabun As Long
@@ -320,7 +320,7 @@ Partial Public Class Form1
             sabun = sabun + 21
             WriteLine(1, sabun) '日付のデータ書き込み
             WriteLine(1, "３週間前")
-            WriteLine(1, ii) '解答欄書き込み
+            WriteLine(1, kotae) '解答欄書き込み
             If (hiduke > 21) Then
                 WriteLine(1, "★")
                 WriteLine(1, 21)
