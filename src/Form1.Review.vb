@@ -22,12 +22,12 @@ Partial Public Class Form1
             FileOpen(1, CurDir() + "\データ\" + namae + ".ini", OpenMode.Append)
             Dim hiduke1 As Date
             hiduke1 = "2009/1/1"
-            Dim kazu As Long
+            Dim sabun As Long
             ' Days are counted from 2009/1/1. The week arguments only matter for week intervals.
             ' Example: k set to 2009/1/11 gives 10, so the stored due day is 17.
-            kazu = DateDiff(DateInterval.Day, hiduke1, k.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-            kazu = kazu + 7
-            WriteLine(1, kazu)
+            sabun = DateDiff(DateInterval.Day, hiduke1, k.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+            sabun = sabun + 7
+            WriteLine(1, sabun)
             WriteLine(1, "１週間前")
             WriteLine(1, kotae)
             ' A shorter interval than last time counts as forgotten. A previous interval of 30
@@ -72,10 +72,10 @@ Partial Public Class Form1
             FileOpen(1, CurDir() + "\データ\" + namae + ".ini", OpenMode.Append)
             Dim hiduke1 As Date
             hiduke1 = "2009/1/1"
-            Dim kazu As Long
-            kazu = DateDiff(DateInterval.Day, hiduke1, k.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-            kazu = kazu + 90
-            WriteLine(1, kazu)
+            Dim sabun As Long
+            sabun = DateDiff(DateInterval.Day, hiduke1, k.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+            sabun = sabun + 90
+            WriteLine(1, sabun)
             WriteLine(1, "３ヶ月前")
             WriteLine(1, kotae)
             If hiduke > 90 Then
@@ -115,10 +115,10 @@ Partial Public Class Form1
             FileOpen(1, CurDir() + "\データ\" + namae + ".ini", OpenMode.Append)
             Dim hiduke1 As Date
             hiduke1 = "2009/1/1"
-            Dim kazu As Long
-            kazu = DateDiff(DateInterval.Day, hiduke1, k.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-            kazu = kazu + 180
-            WriteLine(1, kazu)
+            Dim sabun As Long
+            sabun = DateDiff(DateInterval.Day, hiduke1, k.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+            sabun = sabun + 180
+            WriteLine(1, sabun)
             WriteLine(1, "６ヶ月前")
             WriteLine(1, kotae)
             If hiduke > 180 Then
@@ -158,10 +158,10 @@ Partial Public Class Form1
             FileOpen(1, CurDir() + "\データ\" + namae + ".ini", OpenMode.Append)
             Dim hiduke1 As Date
             hiduke1 = "2009/1/1"
-            Dim kazu As Long
-            kazu = DateDiff(DateInterval.Day, hiduke1, k.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-            kazu = kazu + 365
-            WriteLine(1, kazu)
+            Dim sabun As Long
+            sabun = DateDiff(DateInterval.Day, hiduke1, k.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+            sabun = sabun + 365
+            WriteLine(1, sabun)
             WriteLine(1, "１年前")
             WriteLine(1, kotae)
             If hiduke > 365 Then
@@ -193,7 +193,7 @@ Partial Public Class Form1
     ''' with -1, and those files are deleted.
     ''' </summary>
     Private Sub ListBox1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.DoubleClick
-        Dim kazu As Long
+        Dim hukusyuubi As Long
         Dim mei As String
         annzenn = 1
         Dim atarasii As String
@@ -231,9 +231,9 @@ Partial Public Class Form1
                     Input(1, mei)
                     ' Every name in List.ini must have a readable card file at this point.
                     FileOpen(2, CurDir() + "\データ\" + mei + ".ini", OpenMode.Input)
-                    Input(2, kazu)
+                    Input(2, hukusyuubi)
                     FileClose(2)
-                    If kazu <> -1 Then
+                    If hukusyuubi <> -1 Then
                         FileOpen(3, CurDir() + "\データ\\List2.ini", OpenMode.Append)
                         WriteLine(3, mei)
                         FileClose(3)
@@ -264,13 +264,13 @@ Partial Public Class Form1
     ''' Loads the selected card into the labels and answer box. Skipped while annzenn is 1.
     ''' </summary>
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
-        Dim kazu As String
+        Dim hukusyuubi As String
         Dim mae As String
         Dim kotae As String
         Dim sirusi As String
         If annzenn = 0 And ListBox1.SelectedItem <> "" Then
             FileOpen(1, CurDir() + "\データ\" + ListBox1.Text + ".ini", OpenMode.Input)
-            Input(1, kazu)
+            Input(1, hukusyuubi)
             Input(1, mae)
             ' The answer line is optional. Without it the message appears and the answer box ends
             ' up empty.
@@ -314,10 +314,10 @@ Partial Public Class Form1
             FileOpen(1, CurDir() + "\データ\" + namae + ".ini", OpenMode.Append)
             Dim hiduke1 As Date
             hiduke1 = "2009/1/1"
-            Dim kazu As Long
-            kazu = DateDiff(DateInterval.Day, hiduke1, k.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-            kazu = kazu + 3
-            WriteLine(1, kazu)
+            Dim sabun As Long
+            sabun = DateDiff(DateInterval.Day, hiduke1, k.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+            sabun = sabun + 3
+            WriteLine(1, sabun)
             WriteLine(1, "３日前")
             WriteLine(1, kotae)
             If hiduke > 3 Then
@@ -357,10 +357,10 @@ Partial Public Class Form1
             FileOpen(1, CurDir() + "\データ\" + namae + ".ini", OpenMode.Append)
             Dim hiduke1 As Date
             hiduke1 = "2009/1/1"
-            Dim kazu As Long
-            kazu = DateDiff(DateInterval.Day, hiduke1, k.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-            kazu = kazu + 4
-            WriteLine(1, kazu)
+            Dim sabun As Long
+            sabun = DateDiff(DateInterval.Day, hiduke1, k.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+            sabun = sabun + 4
+            WriteLine(1, sabun)
             WriteLine(1, "４日前")
             WriteLine(1, kotae)
             If hiduke > 4 Then
@@ -400,10 +400,10 @@ Partial Public Class Form1
             FileOpen(1, CurDir() + "\データ\" + namae + ".ini", OpenMode.Append)
             Dim hiduke1 As Date
             hiduke1 = "2009/1/1"
-            Dim kazu As Long
-            kazu = DateDiff(DateInterval.Day, hiduke1, k.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
-            kazu = kazu + 5
-            WriteLine(1, kazu)
+            Dim sabun As Long
+            sabun = DateDiff(DateInterval.Day, hiduke1, k.Value, FirstDayOfWeek.Sunday, FirstWeekOfYear.Jan1)
+            sabun = sabun + 5
+            WriteLine(1, sabun)
             WriteLine(1, "５日前")
             WriteLine(1, kotae)
             If hiduke > 5 Then
