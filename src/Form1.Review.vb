@@ -32,7 +32,7 @@ Partial Public Class Form1
             WriteLine(1, kotae)
             ' A shorter interval than last time counts as forgotten. A previous interval of 30
             ' with 7 now gives ★; an equal or longer interval gives ●.
-            If hiduke > 7 Then
+            If kankaku > 7 Then
                 WriteLine(1, "★")
                 WriteLine(1, 7)
                 Call matigai()
@@ -78,7 +78,7 @@ Partial Public Class Form1
             WriteLine(1, sabun)
             WriteLine(1, "３ヶ月前")
             WriteLine(1, kotae)
-            If hiduke > 90 Then
+            If kankaku > 90 Then
                 WriteLine(1, "★")
                 WriteLine(1, 90)
                 Call matigai()
@@ -121,7 +121,7 @@ Partial Public Class Form1
             WriteLine(1, sabun)
             WriteLine(1, "６ヶ月前")
             WriteLine(1, kotae)
-            If hiduke > 180 Then
+            If kankaku > 180 Then
                 WriteLine(1, "★")
                 WriteLine(1, 180)
                 Call matigai()
@@ -164,7 +164,7 @@ Partial Public Class Form1
             WriteLine(1, sabun)
             WriteLine(1, "１年前")
             WriteLine(1, kotae)
-            If hiduke > 365 Then
+            If kankaku > 365 Then
                 WriteLine(1, "★")
                 WriteLine(1, 365)
                 Call matigai()
@@ -283,10 +283,10 @@ Partial Public Class Form1
             ' and no last interval, so no interval counts as shorter than last time.
             If Not EOF(1) Then
                 Input(1, sirusi)
-                Input(1, hiduke)
+                Input(1, kankaku)
             Else
                 sirusi = ""
-                hiduke = 0
+                kankaku = 0
             End If
             FileClose(1)
             ' Only ★ shows the forgotten note. ● or no mark clears it.
@@ -320,7 +320,7 @@ Partial Public Class Form1
             WriteLine(1, sabun)
             WriteLine(1, "３日前")
             WriteLine(1, kotae)
-            If hiduke > 3 Then
+            If kankaku > 3 Then
                 WriteLine(1, "★")
                 WriteLine(1, 3)
                 Call matigai()
@@ -363,7 +363,7 @@ Partial Public Class Form1
             WriteLine(1, sabun)
             WriteLine(1, "４日前")
             WriteLine(1, kotae)
-            If hiduke > 4 Then
+            If kankaku > 4 Then
                 WriteLine(1, "★")
                 WriteLine(1, 4)
                 Call matigai()
@@ -406,7 +406,7 @@ Partial Public Class Form1
             WriteLine(1, sabun)
             WriteLine(1, "５日前")
             WriteLine(1, kotae)
-            If hiduke > 5 Then
+            If kankaku > 5 Then
                 WriteLine(1, "★")
                 WriteLine(1, 5)
                 Call matigai()

@@ -29,9 +29,9 @@ Partial Public Class Form1
             WriteLine(1, sabun) '日付のデータ書き込み
             WriteLine(1, "６日前")
             WriteLine(1, kotae) '解答欄書き込み
-            ' ★ goes with matigai when hiduke is greater than the chosen interval; ● goes with
+            ' ★ goes with matigai when kankaku is greater than the chosen interval; ● goes with
             ' seikai otherwise.
-            If (hiduke > 6) Then
+            If (kankaku > 6) Then
                 WriteLine(1, "★")
                 WriteLine(1, 6)
                 matigai()
@@ -73,12 +73,12 @@ Partial Public Class Form1
 
             dt = CDate("2009/1/1")
             sabun = DateDiff(DateInterval.Day, dt, k.Value) '2009年01月01日からk.Valueの日付を引いて差を取得しています。
-            ' Same record as the 6-day handler, with 30 days; hiduke above 30 is marked ★.
+            ' Same record as the 6-day handler, with 30 days; kankaku above 30 is marked ★.
             sabun = sabun + 30
             WriteLine(1, sabun) '日付のデータ書き込み
             WriteLine(1, "１ヶ月前")
             WriteLine(1, kotae) '解答欄書き込み
-            If (hiduke > 30) Then
+            If (kankaku > 30) Then
                 WriteLine(1, "★")
                 WriteLine(1, 30)
                 matigai()
@@ -124,7 +124,7 @@ Partial Public Class Form1
             WriteLine(1, sabun) '日付のデータ書き込み
             WriteLine(1, "２ヶ月前")
             WriteLine(1, kotae) '解答欄書き込み
-            If (hiduke > 60) Then
+            If (kankaku > 60) Then
                 WriteLine(1, "★")
                 WriteLine(1, 60)
                 matigai()
@@ -170,7 +170,7 @@ Partial Public Class Form1
             WriteLine(1, sabun) '日付のデータ書き込み
             WriteLine(1, "１日前")
             WriteLine(1, kotae) '解答欄書き込み
-            If (hiduke > 1) Then
+            If (kankaku > 1) Then
                 WriteLine(1, "★")
                 WriteLine(1, 1)
                 matigai()
@@ -216,7 +216,7 @@ Partial Public Class Form1
             WriteLine(1, "２日前")
 
             WriteLine(1, kotae) '解答欄書き込み
-            If (hiduke > 2) Then
+            If (kankaku > 2) Then
                 WriteLine(1, "★")
                 WriteLine(1, 2)
                 matigai()
@@ -275,7 +275,7 @@ Partial Public Class Form1
             WriteLine(1, sabun) '日付のデータ書き込み
             WriteLine(1, "２週間前")
             WriteLine(1, kotae) '解答欄書き込み
-            If (hiduke > 14) Then
+            If (kankaku > 14) Then
                 WriteLine(1, "★")
                 WriteLine(1, 14)
                 matigai()
@@ -321,7 +321,7 @@ Partial Public Class Form1
             WriteLine(1, sabun) '日付のデータ書き込み
             WriteLine(1, "３週間前")
             WriteLine(1, kotae) '解答欄書き込み
-            If (hiduke > 21) Then
+            If (kankaku > 21) Then
                 WriteLine(1, "★")
                 WriteLine(1, 21)
                 matigai()

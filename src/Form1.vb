@@ -10,9 +10,9 @@ Partial Public Class Form1
     Dim kazu As Integer = 0 '単語数
     ''' <summary>
     ''' With no initializer this also starts at 0, so any comparison made before it is first
-    ''' assigned sees 0 rather than a real date value.
+    ''' assigned sees 0 rather than a card's last interval.
     ''' </summary>
-    Dim hiduke As Integer '比較に使う日付
+    Dim kankaku As Integer '比較に使う前回の間隔（日数）
     Dim kyounokazu As Integer = 0 '日付ごとの単語数を記録する
     ''' <summary>
     ''' VB takes the upper bound, not the length, so this holds three slots, indexes 0 to 2.
