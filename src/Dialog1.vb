@@ -5,50 +5,50 @@ Public Class Dialog1
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         '[OK]ボタンがクリックされたときの処理
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
-        Dim n, toukeinohuerukazu, hiduke, kazewario As Integer
+        Dim n, kankaku, hiduke, nokori As Integer
         ' Keep the starting day, because nannnitigo is advanced as items are handed out.
         hiduke = nannnitigo
-        kazewario = huerukazu
+        nokori = huerukazu
         'リストの各項目のファイルを書き直す
         For n = 0 To ListBox1.Items.Count - 1
             Dim title As String = CType(ListBox1.Items.Item(n), String)
-            Dim kaisuu As Integer
+            Dim hukusyuubi As Integer
             ' The optional fields start empty for each item, so a field that its file lacks is
             ' written empty rather than taken over from the item before.
-            Dim hukusyuuhi As String, hukusyuusann As String = "", kadojoukyou As String = ""
-            toukeinohuerukazu = 0
+            Dim mae As String, kotae As String = "", sirusi As String = ""
+            kankaku = 0
             FileOpen(1, CurDir() & "\データ\" & title & ".ini", OpenMode.Input)
-            Input(1, kaisuu)
-            Input(1, hukusyuuhi)
+            Input(1, hukusyuubi)
+            Input(1, mae)
             If Not EOF(1) Then
-                Input(1, hukusyuusann)
+                Input(1, kotae)
             End If
             If Not EOF(1) Then
-                Input(1, kadojoukyou)
-                Input(1, toukeinohuerukazu)
+                Input(1, sirusi)
+                Input(1, kankaku)
             End If
             FileClose(1)
             Kill(CurDir() & "\データ\" & title & ".ini")
             FileOpen(1, CurDir() & "\データ\" & title & ".ini", OpenMode.Append)
             ' Items due exactly on the starting day keep their record; the others get the current
             ' assigned day and a mark.
-            If kaisuu = hiduke Then
-                WriteLine(1, kaisuu)
-                WriteLine(1, hukusyuuhi)
+            If hukusyuubi = hiduke Then
+                WriteLine(1, hukusyuubi)
+                WriteLine(1, mae)
             Else
                 WriteLine(1, nannnitigo)
-                WriteLine(1, hukusyuuhi & "（調整）")
+                WriteLine(1, mae & "（調整）")
             End If
-            WriteLine(1, hukusyuusann)
-            WriteLine(1, kadojoukyou)
-            WriteLine(1, toukeinohuerukazu)
+            WriteLine(1, kotae)
+            WriteLine(1, sirusi)
+            WriteLine(1, kankaku)
             FileClose(1)
             ' Each day takes huerukazu + 1 items before moving on; with huerukazu 2 the counter
             ' runs 2, 1, 0.
-            If kazewario > 0 Then
-                kazewario = kazewario - 1
+            If nokori > 0 Then
+                nokori = nokori - 1
             Else
-                kazewario = huerukazu
+                nokori = huerukazu
                 nannnitigo = nannnitigo + 1
             End If
         Next n
