@@ -11,7 +11,7 @@ Public Class Dialog1
         nokori = huerukazu
         'リストの各項目のファイルを書き直す
         For n = 0 To ListBox1.Items.Count - 1
-            Dim title As String = CType(ListBox1.Items.Item(n), String)
+            Dim title As String = ListBox1.Items(n)
             Dim hukusyuubi As Integer
             ' The optional fields start empty for each item, so a field that its file lacks is
             ' written empty rather than taken over from the item before.
