@@ -136,24 +136,24 @@ Partial Public Class Form1
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
 
-        Dim M1 As String
+        Dim mondai As String
         If MT1.Text <> "" Then
-            M1 = MT1.Text
+            mondai = MT1.Text
             ' The card file is named after the question text, so a duplicate question is rejected
             ' here.
-            If M1.IndexOfAny(kinsimoji) >= 0 Then
+            If mondai.IndexOfAny(kinsimoji) >= 0 Then
                 MessageBox.Show("問題に使えない文字が含まれています", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            ElseIf Not System.IO.File.Exists(CurDir() & "\データ\" & M1 & ".ini") Then
+            ElseIf Not System.IO.File.Exists(CurDir() & "\データ\" & mondai & ".ini") Then
                 Dim x As Object
                 x = MsgBox("単語カードに追加します。よろしいですか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information + MsgBoxStyle.DefaultButton1, "確認")
                 If x = MsgBoxResult.Yes Then
                     FileOpen(1, CurDir() & "\データ\List.ini", OpenMode.Append)
                     WriteLine(1, MT1.Text)
                     FileClose(1)
-                    FileOpen(1, CurDir() & "\データ\" & M1 & ".ini", OpenMode.Append)
+                    FileOpen(1, CurDir() & "\データ\" & mondai & ".ini", OpenMode.Append)
                     FileClose(1)
-                    Kill(CurDir() & "\データ\" & M1 & ".ini")
-                    FileOpen(1, CurDir() & "\データ\" & M1 & ".ini", OpenMode.Append)
+                    Kill(CurDir() & "\データ\" & mondai & ".ini")
+                    FileOpen(1, CurDir() & "\データ\" & mondai & ".ini", OpenMode.Append)
                     Dim d As Long
                     Dim d1 As Date
                     d1 = "2009/1/1"

@@ -3,10 +3,10 @@ Partial Public Class Form1
 
 	Private Sub Button22_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button22.Click
         If MT5.Text <> "" Then
-            Dim a As String = MT5.Text
-            If a.IndexOfAny(kinsimoji) >= 0 Then
+            Dim mondai As String = MT5.Text
+            If mondai.IndexOfAny(kinsimoji) >= 0 Then
                 MessageBox.Show("問題に使えない文字が含まれています", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            ElseIf System.IO.File.Exists(CurDir() & "\データ\" & a & ".ini") = False Then
+            ElseIf System.IO.File.Exists(CurDir() & "\データ\" & mondai & ".ini") = False Then
                 Dim henji As Object = MsgBox("単語カードに追加します。よろしいですか？", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "確認")
                 If henji = MsgBoxResult.Yes Then
                     ' The name goes into List.ini before its card file is written;
@@ -16,10 +16,10 @@ Partial Public Class Form1
                     FileClose(1)
                     ' The file was confirmed absent above, so this create-and-Kill pair leaves no
                     ' file behind and the reopen below starts it empty.
-                    FileOpen(1, CurDir() & "\データ\" & a & ".ini", OpenMode.Append)
+                    FileOpen(1, CurDir() & "\データ\" & mondai & ".ini", OpenMode.Append)
                     FileClose(1)
-                    Kill(CurDir() & "\データ\" & a & ".ini")
-                    FileOpen(1, CurDir() & "\データ\" & a & ".ini", OpenMode.Append)
+                    Kill(CurDir() & "\データ\" & mondai & ".ini")
+                    FileOpen(1, CurDir() & "\データ\" & mondai & ".ini", OpenMode.Append)
                     Dim dateA As Date = "2009/1/1"
                     ' Days are counted with 2009/1/1 as day 1, so a k.Value of 2009/1/10 gives 9 +
                     ' 1 = 10.
@@ -217,20 +217,20 @@ owari: annzenn = 0
 
 	Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         If MT6.Text <> "" Then
-            Dim a As String = MT6.Text
-            If a.IndexOfAny(kinsimoji) >= 0 Then
+            Dim mondai As String = MT6.Text
+            If mondai.IndexOfAny(kinsimoji) >= 0 Then
                 MessageBox.Show("問題に使えない文字が含まれています", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            ElseIf System.IO.File.Exists(CurDir() & "\データ\" & a & ".ini") = False Then
+            ElseIf System.IO.File.Exists(CurDir() & "\データ\" & mondai & ".ini") = False Then
                 Dim henji As Object = MsgBox("単語カードに追加します。よろしいですか？", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "確認")
                 If henji = MsgBoxResult.Yes Then
                     FileOpen(1, CurDir() & "\データ\List.ini", OpenMode.Append)
                     WriteLine(1, MT6.Text)
                     FileClose(1)
-                    FileOpen(1, CurDir() & "\データ\" & a & ".ini", OpenMode.Append)
+                    FileOpen(1, CurDir() & "\データ\" & mondai & ".ini", OpenMode.Append)
                     FileClose(1)
-                    Kill(CurDir() & "\データ\" & a & ".ini")
+                    Kill(CurDir() & "\データ\" & mondai & ".ini")
                     ' Same steps as Button22_Click, for slot 6.
-                    FileOpen(1, CurDir() & "\データ\" & a & ".ini", OpenMode.Append)
+                    FileOpen(1, CurDir() & "\データ\" & mondai & ".ini", OpenMode.Append)
                     Dim dateA As Date = "2009/1/1"
                     Dim nissuu As Long = DateDiff(DateInterval.Day, dateA, k.Value)
                     nissuu = nissuu + 1

@@ -588,16 +588,16 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub tuika(ByVal MT As TextBox, ByVal KT As RichTextBox)
         If MT.Text <> "" Then
-            Dim M As String = MT.Text
-            If M.IndexOfAny(kinsimoji) >= 0 Then
+            Dim mondai As String = MT.Text
+            If mondai.IndexOfAny(kinsimoji) >= 0 Then
                 MessageBox.Show("問題に使えない文字が含まれています", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            ElseIf Not System.IO.File.Exists(CurDir() & "\データ\" & M & ".ini") Then
+            ElseIf Not System.IO.File.Exists(CurDir() & "\データ\" & mondai & ".ini") Then
                 Dim x As Object = MsgBox("単語カードに追加します。よろしいですか？", MsgBoxStyle.YesNo + MsgBoxStyle.Information + MsgBoxStyle.DefaultButton1, "確認")
                 If x = MsgBoxResult.Yes Then
                     FileOpen(1, CurDir() & "\データ\List.ini", OpenMode.Append)
-                    WriteLine(1, M)
+                    WriteLine(1, mondai)
                     FileClose(1)
-                    FileOpen(1, CurDir() & "\データ\" & M & ".ini", OpenMode.Append)
+                    FileOpen(1, CurDir() & "\データ\" & mondai & ".ini", OpenMode.Append)
                     Dim d1 As Date = "2009/1/1"
                     WriteLine(1, DateDiff(DateInterval.Day, d1, k.Value) + 1)
                     WriteLine(1, "1日前")

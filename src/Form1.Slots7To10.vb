@@ -8,13 +8,13 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
         If MT7.Text <> "" Then
-            Dim p As String
-            p = MT7.Text
+            Dim mondai As String
+            mondai = MT7.Text
             ' An existing card file with this name counts as a duplicate. This is the only
             ' duplicate check, and List.ini is not searched.
-            If p.IndexOfAny(kinsimoji) >= 0 Then
+            If mondai.IndexOfAny(kinsimoji) >= 0 Then
                 MessageBox.Show("問題に使えない文字が含まれています", "注意", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            ElseIf System.IO.File.Exists(Environment.CurrentDirectory & "\データ\" & p & ".ini") = False Then
+            ElseIf System.IO.File.Exists(Environment.CurrentDirectory & "\データ\" & mondai & ".ini") = False Then
                 Dim result As Object = MsgBox("単語カードに追加します。よろしいですか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "確認")
                 If result = MsgBoxResult.Yes Then
                     '新規保存のため追記
@@ -29,10 +29,10 @@ Partial Public Class Form1
                     ' Opening in Append creates the file, so the Kill below always has a file to
                     ' delete and cannot fail on a missing one. The reopen then starts from an
                     ' empty file.
-                    FileOpen(1, Environment.CurrentDirectory & "\データ\" & p & ".ini", OpenMode.Append)
+                    FileOpen(1, Environment.CurrentDirectory & "\データ\" & mondai & ".ini", OpenMode.Append)
                     FileClose(1)
-                    Kill(Environment.CurrentDirectory & "\データ\" & p & ".ini")
-                    FileOpen(1, Environment.CurrentDirectory & "\データ\" & p & ".ini", OpenMode.Append)
+                    Kill(Environment.CurrentDirectory & "\データ\" & mondai & ".ini")
+                    FileOpen(1, Environment.CurrentDirectory & "\データ\" & mondai & ".ini", OpenMode.Append)
                     ' The string is converted to a Date at run time using the current culture.
                     Dim day As Date = "2009/1/1"
                     ' Day number counted from 2009/1/1, plus one: a picker date of 2009/1/11 gives
@@ -152,11 +152,11 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         If MT8.Text <> "" Then
-            Dim p As String
-            p = MT8.Text
-            If p.IndexOfAny(kinsimoji) >= 0 Then
+            Dim mondai As String
+            mondai = MT8.Text
+            If mondai.IndexOfAny(kinsimoji) >= 0 Then
                 MessageBox.Show("問題に使えない文字が含まれています", "注意", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            ElseIf System.IO.File.Exists(Environment.CurrentDirectory & "\データ\" & p & ".ini") = False Then
+            ElseIf System.IO.File.Exists(Environment.CurrentDirectory & "\データ\" & mondai & ".ini") = False Then
                 Dim result As Object = MsgBox("単語カードに追加します。よろしいですか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "確認")
                 If result = MsgBoxResult.Yes Then
                     '新規保存のため追記
@@ -168,10 +168,10 @@ Partial Public Class Form1
                     'ファイルを閉じる
                     FileClose(1)
 
-                    FileOpen(1, Environment.CurrentDirectory & "\データ\" & p & ".ini", OpenMode.Append)
+                    FileOpen(1, Environment.CurrentDirectory & "\データ\" & mondai & ".ini", OpenMode.Append)
                     FileClose(1)
-                    Kill(Environment.CurrentDirectory & "\データ\" & p & ".ini")
-                    FileOpen(1, Environment.CurrentDirectory & "\データ\" & p & ".ini", OpenMode.Append)
+                    Kill(Environment.CurrentDirectory & "\データ\" & mondai & ".ini")
+                    FileOpen(1, Environment.CurrentDirectory & "\データ\" & mondai & ".ini", OpenMode.Append)
                     Dim day As Date = "2009/1/1"
                     Dim dates As Long = DateDiff(DateInterval.Day, day, k.Value)
                     dates += 1
@@ -272,11 +272,11 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
         If MT9.Text <> "" Then
-            Dim p As String
-            p = MT9.Text
-            If p.IndexOfAny(kinsimoji) >= 0 Then
+            Dim mondai As String
+            mondai = MT9.Text
+            If mondai.IndexOfAny(kinsimoji) >= 0 Then
                 MessageBox.Show("問題に使えない文字が含まれています", "注意", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            ElseIf System.IO.File.Exists(Environment.CurrentDirectory & "\データ\" & p & ".ini") = False Then
+            ElseIf System.IO.File.Exists(Environment.CurrentDirectory & "\データ\" & mondai & ".ini") = False Then
                 Dim result As Object = MsgBox("単語カードに追加します。よろしいですか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "確認")
                 If result = MsgBoxResult.Yes Then
                     '新規保存のため追記
@@ -288,10 +288,10 @@ Partial Public Class Form1
                     'ファイルを閉じる
                     FileClose(1)
 
-                    FileOpen(1, Environment.CurrentDirectory & "\データ\" & p & ".ini", OpenMode.Append)
+                    FileOpen(1, Environment.CurrentDirectory & "\データ\" & mondai & ".ini", OpenMode.Append)
                     FileClose(1)
-                    Kill(Environment.CurrentDirectory & "\データ\" & p & ".ini")
-                    FileOpen(1, Environment.CurrentDirectory & "\データ\" & p & ".ini", OpenMode.Append)
+                    Kill(Environment.CurrentDirectory & "\データ\" & mondai & ".ini")
+                    FileOpen(1, Environment.CurrentDirectory & "\データ\" & mondai & ".ini", OpenMode.Append)
                     Dim day As Date = "2009/1/1"
                     Dim dates As Long = DateDiff(DateInterval.Day, day, k.Value)
                     dates += 1
@@ -390,11 +390,11 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
         If MT10.Text <> "" Then
-            Dim p As String
-            p = MT10.Text
-            If p.IndexOfAny(kinsimoji) >= 0 Then
+            Dim mondai As String
+            mondai = MT10.Text
+            If mondai.IndexOfAny(kinsimoji) >= 0 Then
                 MessageBox.Show("問題に使えない文字が含まれています", "注意", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            ElseIf System.IO.File.Exists(Environment.CurrentDirectory & "\データ\" & p & ".ini") = False Then
+            ElseIf System.IO.File.Exists(Environment.CurrentDirectory & "\データ\" & mondai & ".ini") = False Then
                 Dim result As Object = MsgBox("単語カードに追加します。よろしいですか？", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "確認")
                 If result = MsgBoxResult.Yes Then
                     '新規保存のため追記
@@ -406,10 +406,10 @@ Partial Public Class Form1
                     'ファイルを閉じる
                     FileClose(1)
 
-                    FileOpen(1, Environment.CurrentDirectory & "\データ\" & p & ".ini", OpenMode.Append)
+                    FileOpen(1, Environment.CurrentDirectory & "\データ\" & mondai & ".ini", OpenMode.Append)
                     FileClose(1)
-                    Kill(Environment.CurrentDirectory & "\データ\" & p & ".ini")
-                    FileOpen(1, Environment.CurrentDirectory & "\データ\" & p & ".ini", OpenMode.Append)
+                    Kill(Environment.CurrentDirectory & "\データ\" & mondai & ".ini")
+                    FileOpen(1, Environment.CurrentDirectory & "\データ\" & mondai & ".ini", OpenMode.Append)
                     Dim day As Date = "2009/1/1"
                     Dim dates As Long = DateDiff(DateInterval.Day, day, k.Value)
                     dates += 1
