@@ -49,7 +49,7 @@ Partial Public Class Form1
         yomikomi()
     End Sub
     Public Sub yomikomi()
-        Dim lF, d As Long
+        Dim hukusyuubi, d As Long
         Dim 内容, 内容2 As String
 
         ListBox1.Items.Clear()
@@ -72,18 +72,18 @@ Partial Public Class Form1
             FileOpen(2, CurDir() & "\データ\" & 内容 & ".ini", OpenMode.Input)
             ' Every card file starts with its due day, followed by a text field. That text field
             ' is checked for "調整" on the next line.
-            Input(2, lF)
+            Input(2, hukusyuubi)
             Input(2, 内容2)
             FileClose(2)
             If 内容2.Contains("調整") Then Ltyouseityuu.Visible = True
             ' A card is due when its stored day is on or before the selected date. The value -1
             ' marks a deleted card and is never listed.
-            If lF <= d And lF <> -1 Then
+            If hukusyuubi <= d And hukusyuubi <> -1 Then
                 ListBox1.Items.Add(内容)
                 kyounokazu = kyounokazu + 1
             End If
             ' The total counts every card that is not deleted, whether or not it is due.
-            If lF <> -1 Then kazu = kazu + 1
+            If hukusyuubi <> -1 Then kazu = kazu + 1
         Loop
         Lkazu.Text = kazu
         Lkyou.Text = kyounokazu
@@ -191,17 +191,17 @@ Partial Public Class Form1
             Dim x As Object
             x = MsgBox("選択している項目を削除します。よろしいですか？", MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question, "削除")
             If x = MsgBoxResult.Yes Then
-                Dim a As String
-                Dim lF As Long
+                Dim namae As String
+                Dim hukusyuubi As Long
                 Me.Cursor = Cursors.WaitCursor
-                a = ListBox1.SelectedItem
+                namae = ListBox1.SelectedItem
                 ' A deleted card is first overwritten with the single value -1. The pass below
                 ' then treats any card file holding -1 as deleted, removes it and leaves it out of
                 ' the rebuilt list.
-                Kill(CurDir() & "\データ\" & a & ".ini")
-                FileOpen(1, CurDir() & "\データ\" & a & ".ini", OpenMode.Append)
-                lF = -1
-                Write(1, lF)
+                Kill(CurDir() & "\データ\" & namae & ".ini")
+                FileOpen(1, CurDir() & "\データ\" & namae & ".ini", OpenMode.Append)
+                hukusyuubi = -1
+                Write(1, hukusyuubi)
                 FileClose(1)
 
                 ListBox1.Items.RemoveAt(ListBox1.SelectedIndex)
@@ -219,9 +219,9 @@ Partial Public Class Form1
                 Do While Not EOF(1)
                     Input(1, 内容)
                     FileOpen(2, CurDir() & "\データ\" & 内容 & ".ini", OpenMode.Input)
-                    Input(2, lF)
+                    Input(2, hukusyuubi)
                     FileClose(2)
-                    If lF <> -1 Then
+                    If hukusyuubi <> -1 Then
                         FileOpen(3, CurDir() & "\データ\" & "\List2.ini", OpenMode.Append)
                         WriteLine(3, 内容)
                         FileClose(3)

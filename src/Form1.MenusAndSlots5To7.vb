@@ -91,7 +91,7 @@ idougo:     If be = 0 Then
                 kyounokazu = kyounokazu - 1
                 Lkyou.Text = kyounokazu
                 Dim tmp As String
-                Dim kmoti2 As Long
+                Dim hukusyuubi As Long
                 FileOpen(1, CurDir() & "\データ\" & "\List.ini", OpenMode.Input)
                 Do Until EOF(1)
                     Input(1, tmp)
@@ -99,11 +99,11 @@ idougo:     If be = 0 Then
                     ' on number 3. Every name in List.ini needs its card file, because opening a
                     ' missing one for Input raises an error.
                     FileOpen(2, CurDir() & "\データ\" & tmp & ".ini", OpenMode.Input)
-                    Input(2, kmoti2)
+                    Input(2, hukusyuubi)
                     FileClose(2)
                     ' A first value of -1 marks a card for removal; any other value keeps its name
                     ' in the rebuilt list.
-                    If kmoti2 <> -1 Then
+                    If hukusyuubi <> -1 Then
                         FileOpen(3, CurDir() & "\データ\" & "\List2.ini", OpenMode.Append)
                         WriteLine(3, tmp)
                         FileClose(3)
