@@ -1,7 +1,7 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-#Region "明日の復習"
+#Region "7問目・8問目"
     ''' <summary>
     ''' Saves the card typed in MT7 and KT7. MT7 becomes both the List.ini entry and the card's file
     ''' name, so it must be a valid file name.
@@ -115,7 +115,7 @@ Partial Public Class Form1
             M8.Visible = True
             MT8.Visible = True
             Lnokori8.ForeColor = Color.Red
-            ' Scrolling and restoring the window bring the expired round into view.
+            ' Scrolling and restoring the window bring the expired slot into view.
             Panel1.ScrollControlIntoView(Lnokori8)
             If WindowState <> FormWindowState.Normal Then
                 WindowState = FormWindowState.Normal
@@ -176,7 +176,7 @@ Partial Public Class Form1
                     Dim dates As Long = DateDiff(DateInterval.Day, day, k.Value)
                     dates += 1
                     WriteLine(1, dates)
-                    ' Every save handler writes this same 1日前 label, whichever round it belongs
+                    ' Every save handler writes this same 1日前 label, whichever slot it belongs
                     ' to.
                     WriteLine(1, "1日前")
                     WriteLine(1, KT8.Text)
@@ -197,9 +197,9 @@ Partial Public Class Form1
         End If
     End Sub
 #End Region
-#Region "一週間後の復習"
+#Region "９問目"
     ''' <summary>
-    ''' Same three-state cycle as start8, for round 9.
+    ''' Same three-state cycle as start8, for slot 9.
     ''' </summary>
     Private Sub start9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles start9.Click
         If (Not Timer9.Enabled) And (start9.Text = "暗記スタート") Then
@@ -315,9 +315,9 @@ Partial Public Class Form1
         End If
     End Sub
 #End Region
-#Region "二週間後の復習"
+#Region "10問目"
     ''' <summary>
-    ''' Same three-state cycle as start8, for round 10.
+    ''' Same three-state cycle as start8, for slot 10.
     ''' </summary>
     Private Sub start10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles start10.Click
         If (Not Timer10.Enabled) And (start10.Text = "暗記スタート") Then
