@@ -29,10 +29,10 @@ Partial Public Class Form1
     ''' </summary>
     Dim a As String '質問用文字列
     ''' <summary>
-    ''' A card's file is named after its question, so a question may hold none of the characters
-    ''' that a file name refuses, nor the backslash that the paths here are joined with.
+    ''' A card's file is named after its question, so a question may hold none of the characters that
+    ''' a Windows file name refuses, here too: Mono's own list holds only NUL and the slash.
     ''' </summary>
-    Dim kinsimoji() As Char = (New String(System.IO.Path.GetInvalidFileNameChars()) & "\").ToCharArray() '問題に使えない文字
+    Dim kinsimoji() As Char = (New String(System.IO.Path.GetInvalidFileNameChars()) & "\/:*?""<>|").ToCharArray() '問題に使えない文字
 
     ''' <summary>
     ''' InitializeComponent must run first. It creates the controls and assigns the WithEvents

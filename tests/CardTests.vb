@@ -63,7 +63,8 @@ Public Class CardTests
                     End Sub, files.ToArray())
     End Sub
 
-    ' A name with a slash can't name a card file, so it is refused like an existing one.
+    ' A name with a slash or a question mark can't name a card file, so it is refused like an
+    ' existing one.
     <Fact>
     Sub RenameFollowsTheNewNameAndRefusesAnExistingOneOrCancel()
         Dim T As Long = Today()
@@ -79,6 +80,9 @@ Public Class CardTests
                          Raise(f.ListBox1, "OnDoubleClick")
                          Assert.Equal("警告", Seen.Last())
                          Answer(Press("OK", "x/y"), Press("OK"))
+                         Raise(f.ListBox1, "OnDoubleClick")
+                         Assert.Equal("注意", Seen.Last())
+                         Answer(Press("OK", "a?b"), Press("OK"))
                          Raise(f.ListBox1, "OnDoubleClick")
                          Assert.Equal("注意", Seen.Last())
                          Answer(Press("Cancel"))

@@ -18,7 +18,8 @@ Public Class SlotTests
                     End Sub)
     End Sub
 
-    ' A question is the name of its card's file, so one with a slash or a backslash is refused too.
+    ' A question is the name of its card's file, so one with a slash, a backslash or a quote is
+    ' refused too.
     <Fact>
     Sub EachSlotRefusesAnEmptyQuestionAndAnExistingName()
         Start(True, Sub(f)
@@ -28,12 +29,15 @@ Public Class SlotTests
                             Field(f, "MT" & n).Text = If(n Mod 2 = 0, "a/b", "a\b")
                             Answer(Press("OK"))
                             Field(f, Adds(n - 1)).PerformClick()
+                            Field(f, "MT" & n).Text = "say ""hi"""
+                            Answer(Press("OK"))
+                            Field(f, Adds(n - 1)).PerformClick()
                             Field(f, "MT" & n).Text = "old"
                             Answer(Press("OK"))
                             Field(f, Adds(n - 1)).PerformClick()
                             Assert.Equal("old", Field(f, "MT" & n).Text)
                         Next
-                        Assert.Equal(Enumerable.Repeat({"注意", "注意", "警告"}, 10).SelectMany(Function(x) x), Seen)
+                        Assert.Equal(Enumerable.Repeat({"注意", "注意", "注意", "警告"}, 10).SelectMany(Function(x) x), Seen)
                         Assert.Equal(List("old"), File.ReadAllText(Data("List.ini")))
                         Assert.Equal("1", f.Lkazu.Text)
                     End Sub, "List.ini", List("old"), "old.ini", Card(5))
